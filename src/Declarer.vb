@@ -80,4 +80,29 @@ Public Module Declarer
         End Function
     End Class
 
+    ''' <summary>
+    ''' Comparer of ListViewItems by the text of one column, so a list sorted with it follows that
+    ''' column; the order is reversed for SortOrder.Descending.
+    ''' </summary>
+    Public Class ListViewItemComparer
+        Implements IComparer
+
+        Private col As Integer
+        Private order As SortOrder
+
+        Public Sub New(ByVal column As Integer, ByVal order As SortOrder)
+            col = column
+            Me.order = order
+        End Sub
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer _
+         Implements IComparer.Compare
+            Dim result As Integer = String.Compare(CType(x, ListViewItem).SubItems(col).Text, _
+                                                   CType(y, ListViewItem).SubItems(col).Text)
+            ' Swapping the sign lists the larger text first.
+            If order = SortOrder.Descending Then result = -result
+            Return result
+        End Function
+    End Class
+
 End Module

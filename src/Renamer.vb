@@ -4,7 +4,7 @@ Public Class Renamer
     Private Sub SettingsChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbCase.SelectedIndexChanged, nudStart.ValueChanged, tbPattern.TextChanged
         ' Errors are skipped and execution resumes at the next statement unless startPath ends in
         ' "debug" (any case). In that build, errors are raised instead.
-        If Not LCase(Declarer.startPath) Like "*debug" Then On Error Resume Next
+        If Not Strings.LCase(Declarer.startPath) Like "*debug" Then On Error Resume Next
         ' Me_Load sets this flag while it fills cbTemplates. Selecting a template loads pattern,
         ' start and case one control at a time, and each change fires this handler. Without the
         ' flag, the half-loaded values would be written back over the stored record.
@@ -28,7 +28,7 @@ Public Class Renamer
         SelfServices.RenamePreview(tbPattern.Text, nudStart.Value, SelfServices.GetCaseCodeByIndex(cbCase.SelectedIndex), tlvPreview)
     End Sub
     Private Sub Me_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        If Not LCase(startPath) Like "*debug" Then On Error Resume Next
+        If Not Strings.LCase(startPath) Like "*debug" Then On Error Resume Next
         LoadLangText()
         ' Load template
         _loading = True
@@ -47,7 +47,7 @@ Public Class Renamer
     End Sub
     Private _loading As Boolean
     Private Sub cbTemplates_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTemplates.SelectedIndexChanged
-        If Not LCase(startPath) Like "*debug" Then On Error Resume Next
+        If Not Strings.LCase(startPath) Like "*debug" Then On Error Resume Next
         Dim as1() As String = Split(My.Settings.temps, "|")
         Dim temp() As String
         For Each temp_s As String In as1
@@ -154,7 +154,7 @@ Public Class Renamer
                                 current_dir = Path.GetDirectoryName(lvi.Tag.ToString)
                                 ' GetDirectoryName returns no trailing separator except for a
                                 ' root, so one is added before the new name is appended.
-                                If Right(current_dir, 1) <> "\" Then current_dir &= "\"
+                                If Strings.Right(current_dir, 1) <> "\" Then current_dir &= "\"
                                 ' Rename the file/directory
                                 Try
                                     Rename(lvi.Tag.ToString, current_dir & lvi.SubItems(1).Text)
@@ -189,7 +189,7 @@ Public Class Renamer
         End Select
     End Sub
     Private Sub LoadLangText()
-        If Not LCase(startPath) Like "*debug" Then On Error Resume Next
+        If Not Strings.LCase(startPath) Like "*debug" Then On Error Resume Next
         Me.Text = SelfServices.Nosa(Me.AccessibleDescription)
         For Each ctrl As Control In Me.Controls
             ' AccessibleDescription holds a text key and AccessibleName a tooltip key. The icon
