@@ -4,8 +4,13 @@ Imports System.Reflection
 Public Class StartTests
     ''' <summary>Runs the program's own start-up handler, as My.Application does before the main form.</summary>
     Friend Shared Sub StartUp()
-        GetType(My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(My.Application, New Object() {Nothing, Nothing})
+        Handle(My.Application, "MyApplication_Startup", Nothing, Nothing)
+    End Sub
+
+    ''' <summary>Calls a private event handler as its event would.</summary>
+    Friend Shared Sub Handle(target As Object, handler As String, sender As Object, e As EventArgs)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
+            Invoke(target, New Object() {sender, e})
     End Sub
 
     <Fact>

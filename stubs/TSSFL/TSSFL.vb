@@ -5,6 +5,14 @@ Namespace TSSFL.UIControl
     ''' <summary>The list view the program's forms use.</summary>
     Public Class TListView
         Inherits ListView
+
+        ''' <summary>
+        ''' Finds nothing in an empty list, as Windows does; Mono's ListView throws there instead.
+        ''' </summary>
+        Public Shadows Function FindItemWithText(text As String, includeSubItemsInSearch As Boolean, startIndex As Integer, isPrefixSearch As Boolean) As ListViewItem
+            If Items.Count = 0 Then Return Nothing
+            Return MyBase.FindItemWithText(text, includeSubItemsInSearch, startIndex, isPrefixSearch)
+        End Function
     End Class
 
 End Namespace
