@@ -12,8 +12,7 @@ Public Class LanguageTests
 
     <Fact>
     Public Sub ChoosingDeutschStoresItAndRelabelsTheMainWindow()
-        My.Settings.lang = "en"
-        StartTests.StartUp()
+        StartTests.StartInEnglish()
         My.Forms.Main.LoadLangText()
         Try
             Choose("Deutsch")

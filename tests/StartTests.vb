@@ -7,6 +7,11 @@ Public Class StartTests
         Handle(My.Application, "MyApplication_Startup", Nothing, Nothing)
     End Sub
 
+    Friend Shared Sub StartInEnglish()
+        My.Settings.lang = "en"
+        StartUp()
+    End Sub
+
     ''' <summary>Calls a private event handler as its event would.</summary>
     Friend Shared Sub Handle(target As Object, handler As String, sender As Object, e As EventArgs)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
