@@ -170,7 +170,6 @@ Partial Class Renamer
         Me.tlvPreview.Name = "tlvPreview"
         Me.tlvPreview.ShowItemToolTips = True
         Me.tlvPreview.Size = New System.Drawing.Size(372, 191)
-        Me.tlvPreview.Sorting = System.Windows.Forms.SortOrder.Ascending
         Me.tlvPreview.TabIndex = 17
         Me.tlvPreview.UseCompatibleStateImageBehavior = False
         Me.tlvPreview.View = System.Windows.Forms.View.Details

@@ -345,9 +345,9 @@ HasROM:
         With Renamer.tlvPreview
             .Items.Clear()
             For Each kvp As KeyValuePair(Of Double, String) In sd
-                ' The part after the last backslash is the name. The new-name column starts as a
+                ' The part after the last separator is the name. The new-name column starts as a
                 ' copy of it.
-                outputName = kvp.Value.Substring(kvp.Value.LastIndexOf("\"c) + 1)
+                outputName = IO.Path.GetFileName(kvp.Value)
                 lvi = .Items.Add(outputName)
                 lvi.SubItems.Add(outputName)
                 lvi.Tag = kvp.Value

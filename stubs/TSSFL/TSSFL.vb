@@ -13,6 +13,19 @@ Namespace TSSFL.UIControl
             If Items.Count = 0 Then Return Nothing
             Return MyBase.FindItemWithText(text, includeSubItemsInSearch, startIndex, isPrefixSearch)
         End Function
+
+        ''' <summary>
+        ''' Brings the item into view. Mono scrolls it to the top even where the whole list fits,
+        ''' hiding the items above it with no scroll bar; Windows leaves such a list as it is.
+        ''' </summary>
+        Public Shadows Property TopItem As ListViewItem
+            Get
+                Return MyBase.TopItem
+            End Get
+            Set(value As ListViewItem)
+                value.EnsureVisible()
+            End Set
+        End Property
     End Class
 
 End Namespace
