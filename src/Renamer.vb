@@ -154,7 +154,7 @@ Public Class Renamer
                                 current_dir = Path.GetDirectoryName(lvi.Tag.ToString)
                                 ' GetDirectoryName returns no trailing separator except for a
                                 ' root, so one is added before the new name is appended.
-                                If Strings.Right(current_dir, 1) <> "\" Then current_dir &= "\"
+                                If Strings.Right(current_dir, 1) <> Path.DirectorySeparatorChar Then current_dir &= Path.DirectorySeparatorChar
                                 ' Rename the file/directory
                                 Try
                                     Rename(lvi.Tag.ToString, current_dir & lvi.SubItems(1).Text)
