@@ -2,14 +2,8 @@
 
 ''' <summary>J2, J3: browsing the tree and the source list, and going up and into folders.</summary>
 Public Class BrowseTests
-    Private ReadOnly main As Main
+    Private ReadOnly main As Main = StartTests.ShownMain()
     Private ReadOnly dir As String = Dialogs.NewFolder()
-
-    Public Sub New()
-        StartTests.StartInEnglish()
-        main = My.Forms.Main
-        main.Show()
-    End Sub
 
     Private Function Node(folder As String) As TreeNode
         Dim tn As New TreeNode(Path.GetFileName(folder)) With {.Name = folder}

@@ -5,10 +5,8 @@ Public Class RenamerTests
 
     ''' <summary>Opens the renamer from the main window with a.txt, b.log, sub and sub\c.txt as targets.</summary>
     Public Sub New()
-        StartTests.StartInEnglish()
+        Dim main As Main = StartTests.ShownMain()
         SelfServices.InitSettings()
-        Dim main As Main = My.Forms.Main
-        main.Show()
         StartTests.Handle(main, "Commands", main.bClear, EventArgs.Empty)
         For Each item In {"a.txt", "b.log", "sub", Path.Combine("sub", "c.txt")}
             Dialogs.Answer(Sub() StartTests.Handle(main, "Commands", main.bAdd, EventArgs.Empty), "=" & Path.Combine(dir, item))

@@ -12,6 +12,13 @@ Public Class StartTests
         StartUp()
     End Sub
 
+    ''' <summary>Starts in English and shows the main window.</summary>
+    Friend Shared Function ShownMain() As Main
+        StartInEnglish()
+        My.Forms.Main.Show()
+        Return My.Forms.Main
+    End Function
+
     ''' <summary>Calls a private event handler as its event would.</summary>
     Friend Shared Sub Handle(target As Object, handler As String, sender As Object, e As EventArgs)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).

@@ -1,18 +1,20 @@
 ''' <summary>J4–J9: choosing targets, copying paths, running, the target list, sorting and the renamer.</summary>
 Public Class TargetTests
-    Private ReadOnly main As Main
+    Private ReadOnly main As Main = StartTests.ShownMain()
     Private ReadOnly dir As String = Dialogs.NewFolder()
 
     Public Sub New()
-        StartTests.StartInEnglish()
-        main = My.Forms.Main
-        main.Show()
         Command(main.bClear)
         SelfServices.LoadSource(dir)
     End Sub
 
     Private Sub Command(button As Control)
         StartTests.Handle(main, "Commands", button, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Adds a resource manually, as typed into the input box.</summary>
+    Private Sub Add(resource As String)
+        Dialogs.Answer(Sub() Command(main.bAdd), "=" & resource)
     End Sub
 
     Private Function Targets() As String()
@@ -81,8 +83,8 @@ Public Class TargetTests
     <Fact>
     Public Sub AddRemoveAndClearTheTargetList()
         Dim file As String = Path.Combine(dir, "a.txt")
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & file)
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.Combine(dir, "sub"))
+        Add(file)
+        Add(Path.Combine(dir, "sub"))
         Assert.Equal({file, Path.Combine(dir, "sub")}, Targets())
 
         main.tlvTarget.Items(1).Selected = False
@@ -96,11 +98,11 @@ Public Class TargetTests
     <Fact>
     Public Sub AddRefusesEmptyMissingDriveRootAndDuplicate()
         Dim prompt As String = SelfServices.Nosa("manual_add")
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & dir)
+        Add(dir)
         Assert.Equal({prompt}, Dialogs.Answer(Sub() Command(main.bAdd), "= ", "OK"))
         Assert.Equal({prompt, SelfServices.Nosa("res_no_exist1")}, Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.Combine(dir, "none"), "OK"))
         Assert.Equal({prompt, SelfServices.Nosa("add_drive")}, Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.GetPathRoot(dir), "OK"))
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & dir)
+        Add(dir)
 
         Assert.Equal({dir}, Targets())
     End Sub
@@ -124,8 +126,8 @@ Public Class TargetTests
     <Fact>
     Public Sub RenameOpensTheRenamerWithTheTargetsLongestPathFirst()
         Dim sub1 As String = Path.Combine(dir, "sub")
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & sub1)
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.Combine(sub1, "c.txt"))
+        Add(sub1)
+        Add(Path.Combine(sub1, "c.txt"))
 
         Dialogs.Answer(Sub() Command(main.bRename), "Cancel")
 

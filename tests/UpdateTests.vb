@@ -44,8 +44,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub SilentCheckShowsTheNewsLabelOnlyForANewerVersion()
-        StartTests.StartInEnglish()
-        My.Forms.Main.Show()
+        StartTests.ShownMain()
 
         Assert.True(CheckAgainst("1.1"))
         Assert.Equal("New version found: v1.1", My.Forms.Main.lNews.Text)
@@ -54,8 +53,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub SilentCheckWithNoServerLeavesTheLabelHidden()
-        StartTests.StartInEnglish()
-        My.Forms.Main.Show()
+        StartTests.ShownMain()
         My.Forms.Main.lNews.Visible = True
 
         Assert.False(CheckAgainst(Nothing))

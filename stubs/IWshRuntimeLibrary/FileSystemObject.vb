@@ -78,11 +78,12 @@ Namespace IWshRuntimeLibrary
         End Property
     End Class
 
-    Public Class Folder
-        Private ReadOnly info As IO.DirectoryInfo
+    ''' <summary>What a folder and a file have alike.</summary>
+    Public MustInherit Class Item
+        Protected ReadOnly info As IO.FileSystemInfo
 
-        Friend Sub New(di As IO.DirectoryInfo)
-            info = di
+        Friend Sub New(fsi As IO.FileSystemInfo)
+            info = fsi
         End Sub
 
         Public ReadOnly Property Name As String
@@ -94,12 +95,6 @@ Namespace IWshRuntimeLibrary
         Public ReadOnly Property Path As String
             Get
                 Return info.FullName
-            End Get
-        End Property
-
-        Public ReadOnly Property Type As String
-            Get
-                Return "File folder"
             End Get
         End Property
 
@@ -115,18 +110,6 @@ Namespace IWshRuntimeLibrary
             End Get
         End Property
 
-        Public ReadOnly Property SubFolders As Folders
-            Get
-                Return New Folders(info)
-            End Get
-        End Property
-
-        Public ReadOnly Property Files As Files
-            Get
-                Return New Files(info)
-            End Get
-        End Property
-
         Public ReadOnly Property Drive As Drive
             Get
                 Return Drive.Holding(info.FullName)
@@ -134,28 +117,42 @@ Namespace IWshRuntimeLibrary
         End Property
     End Class
 
-    Public Class File
-        Private ReadOnly info As IO.FileInfo
+    Public Class Folder
+        Inherits Item
 
-        Friend Sub New(fi As IO.FileInfo)
-            info = fi
+        Friend Sub New(di As IO.DirectoryInfo)
+            MyBase.New(di)
         End Sub
 
-        Public ReadOnly Property Name As String
+        Public ReadOnly Property Type As String
             Get
-                Return info.Name
+                Return "File folder"
             End Get
         End Property
 
-        Public ReadOnly Property Path As String
+        Public ReadOnly Property SubFolders As Items(Of Folder)
             Get
-                Return info.FullName
+                Return New Items(Of Folder)(Function() DirectCast(info, IO.DirectoryInfo).GetDirectories().Select(Function(d) New Folder(d)))
             End Get
         End Property
+
+        Public ReadOnly Property Files As Items(Of File)
+            Get
+                Return New Items(Of File)(Function() DirectCast(info, IO.DirectoryInfo).GetFiles().Select(Function(f) New File(f)))
+            End Get
+        End Property
+    End Class
+
+    Public Class File
+        Inherits Item
+
+        Friend Sub New(fi As IO.FileInfo)
+            MyBase.New(fi)
+        End Sub
 
         Public ReadOnly Property Size As Long
             Get
-                Return info.Length
+                Return DirectCast(info, IO.FileInfo).Length
             End Get
         End Property
 
@@ -166,67 +163,25 @@ Namespace IWshRuntimeLibrary
                 Return info.Extension.Substring(1).ToUpper() & " File"
             End Get
         End Property
-
-        Public ReadOnly Property DateCreated As Date
-            Get
-                Return info.CreationTime
-            End Get
-        End Property
-
-        Public ReadOnly Property DateLastModified As Date
-            Get
-                Return info.LastWriteTime
-            End Get
-        End Property
-
-        Public ReadOnly Property Drive As Drive
-            Get
-                Return Drive.Holding(info.FullName)
-            End Get
-        End Property
     End Class
 
-    ''' <summary>A folder's subfolders in name order; reading them throws where access is denied.</summary>
-    Public Class Folders
-        Implements IEnumerable(Of Folder)
-        Private ReadOnly parent As IO.DirectoryInfo
+    ''' <summary>A folder's subfolders or files in name order; reading them throws where access is denied.</summary>
+    Public Class Items(Of T As Item)
+        Implements IEnumerable(Of T)
+        Private ReadOnly read As Func(Of IEnumerable(Of T))
 
-        Friend Sub New(di As IO.DirectoryInfo)
-            parent = di
+        Friend Sub New(read As Func(Of IEnumerable(Of T)))
+            Me.read = read
         End Sub
 
         Public ReadOnly Property Count As Integer
             Get
-                Return parent.GetDirectories().Length
+                Return read().Count()
             End Get
         End Property
 
-        Public Function GetEnumerator() As IEnumerator(Of Folder) Implements IEnumerable(Of Folder).GetEnumerator
-            Return parent.GetDirectories().OrderBy(Function(d) d.Name, StringComparer.OrdinalIgnoreCase).Select(Function(d) New Folder(d)).GetEnumerator()
-        End Function
-
-        Private Function GetEnumerator1() As Collections.IEnumerator Implements Collections.IEnumerable.GetEnumerator
-            Return GetEnumerator()
-        End Function
-    End Class
-
-    ''' <summary>A folder's files in name order; reading them throws where access is denied.</summary>
-    Public Class Files
-        Implements IEnumerable(Of File)
-        Private ReadOnly parent As IO.DirectoryInfo
-
-        Friend Sub New(di As IO.DirectoryInfo)
-            parent = di
-        End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return parent.GetFiles().Length
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator(Of File) Implements IEnumerable(Of File).GetEnumerator
-            Return parent.GetFiles().OrderBy(Function(f) f.Name, StringComparer.OrdinalIgnoreCase).Select(Function(f) New File(f)).GetEnumerator()
+        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
+            Return read().OrderBy(Function(i) i.Name, StringComparer.OrdinalIgnoreCase).GetEnumerator()
         End Function
 
         Private Function GetEnumerator1() As Collections.IEnumerator Implements Collections.IEnumerable.GetEnumerator
