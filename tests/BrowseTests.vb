@@ -51,7 +51,7 @@ Public Class BrowseTests
     Public Sub UpOpensTheParentFolder()
         SelfServices.LoadSource(Path.Combine(dir, "sub"))
 
-        StartTests.Handle(main, "Commands", main.bUp, EventArgs.Empty)
+        StartTests.Command(main.bUp)
 
         Assert.Equal(dir, main.lCurrentPath.Tag)
     End Sub

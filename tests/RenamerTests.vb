@@ -7,11 +7,11 @@ Public Class RenamerTests
     Public Sub New()
         Dim main As Main = StartTests.ShownMain()
         SelfServices.InitSettings()
-        StartTests.Handle(main, "Commands", main.bClear, EventArgs.Empty)
+        StartTests.Command(main.bClear)
         For Each item In {"a.txt", "b.log", "sub", Path.Combine("sub", "c.txt")}
-            Dialogs.Answer(Sub() StartTests.Handle(main, "Commands", main.bAdd, EventArgs.Empty), "=" & Path.Combine(dir, item))
+            StartTests.AddResource(Path.Combine(dir, item))
         Next
-        Dialogs.Answer(Sub() StartTests.Handle(main, "Commands", main.bRename, EventArgs.Empty), "Cancel")
+        Dialogs.Answer(Sub() StartTests.Command(main.bRename), "Cancel")
         renamer = My.Forms.Renamer
         renamer.cbTemplates.SelectedIndex = 0
     End Sub

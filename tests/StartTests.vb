@@ -19,6 +19,16 @@ Public Class StartTests
         Return My.Forms.Main
     End Function
 
+    ''' <summary>Runs a main-window command as its button does.</summary>
+    Friend Shared Sub Command(button As Control)
+        Handle(My.Forms.Main, "Commands", button, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Adds a resource to the target list manually, as typed into the input box.</summary>
+    Friend Shared Sub AddResource(resource As String)
+        Dialogs.Answer(Sub() Command(My.Forms.Main.bAdd), "=" & resource)
+    End Sub
+
     ''' <summary>Calls a private event handler as its event would.</summary>
     Friend Shared Sub Handle(target As Object, handler As String, sender As Object, e As EventArgs)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).

@@ -4,17 +4,8 @@ Public Class TargetTests
     Private ReadOnly dir As String = Dialogs.NewFolder()
 
     Public Sub New()
-        Command(main.bClear)
+        StartTests.Command(main.bClear)
         SelfServices.LoadSource(dir)
-    End Sub
-
-    Private Sub Command(button As Control)
-        StartTests.Handle(main, "Commands", button, EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Adds a resource manually, as typed into the input box.</summary>
-    Private Sub Add(resource As String)
-        Dialogs.Answer(Sub() Command(main.bAdd), "=" & resource)
     End Sub
 
     Private Function Targets() As String()
@@ -37,13 +28,13 @@ Public Class TargetTests
 
     <Fact>
     Public Sub CheckAllInvertAndFind()
-        Command(main.bAll)
+        StartTests.Command(main.bAll)
         Assert.Equal(3, Targets().Length)
 
-        Command(main.bInvert)
+        StartTests.Command(main.bInvert)
         Assert.Empty(Targets())
 
-        Dialogs.Answer(Sub() Command(main.bFind), "=.TXT")
+        Dialogs.Answer(Sub() StartTests.Command(main.bFind), "=.TXT")
         Assert.Equal({Path.Combine(dir, "a.txt")}, Targets())
     End Sub
 
@@ -52,7 +43,7 @@ Public Class TargetTests
         Source("a.txt").Selected = True
         Source("sub").Selected = True
 
-        Dim shown = Dialogs.Answer(Sub() Command(main.bPath), "OK")
+        Dim shown = Dialogs.Answer(Sub() StartTests.Command(main.bPath), "OK")
 
         Assert.Equal({SelfServices.Nosa("copied_path")}, shown)
         Assert.Equal(Path.Combine(dir, "a.txt") & vbCrLf & Path.Combine(dir, "sub") & vbCrLf, Clipboard.GetText())
@@ -60,10 +51,10 @@ Public Class TargetTests
 
     <Fact>
     Public Sub SourceCommandsRefuseAnEmptyListOrNoSelection()
-        Assert.Equal({SelfServices.Nosa("sel_item")}, Dialogs.Answer(Sub() Command(main.bPath), "OK"))
+        Assert.Equal({SelfServices.Nosa("sel_item")}, Dialogs.Answer(Sub() StartTests.Command(main.bPath), "OK"))
 
         main.tlvSource.Items.Clear()
-        Assert.Equal({SelfServices.Nosa("no_data")}, Dialogs.Answer(Sub() Command(main.bRun), "OK"))
+        Assert.Equal({SelfServices.Nosa("no_data")}, Dialogs.Answer(Sub() StartTests.Command(main.bRun), "OK"))
     End Sub
 
     <Fact>
@@ -71,10 +62,10 @@ Public Class TargetTests
         Source("a.txt").Selected = True
         Source("sub").Selected = True
 
-        Dim opened = Dialogs.Opened(Sub() Command(main.bRun), 2)
+        Dim opened = Dialogs.Opened(Sub() StartTests.Command(main.bRun), 2)
         Assert.Equal({Path.Combine(dir, "a.txt"), Path.Combine(dir, "sub")}, opened.OrderBy(Function(p) p))
 
-        Dim shown = Dialogs.Answer(Sub() Command(main.bPro), "OK", "OK")
+        Dim shown = Dialogs.Answer(Sub() StartTests.Command(main.bPro), "OK", "OK")
         Assert.Equal(2, shown.Count)
         Assert.Contains("Path: " & Path.Combine(dir, "a.txt"), shown(0))
         Assert.Contains("Size: 2,000 bytes", shown(0))
@@ -83,26 +74,26 @@ Public Class TargetTests
     <Fact>
     Public Sub AddRemoveAndClearTheTargetList()
         Dim file As String = Path.Combine(dir, "a.txt")
-        Add(file)
-        Add(Path.Combine(dir, "sub"))
+        StartTests.AddResource(file)
+        StartTests.AddResource(Path.Combine(dir, "sub"))
         Assert.Equal({file, Path.Combine(dir, "sub")}, Targets())
 
         main.tlvTarget.Items(1).Selected = False
-        Command(main.bRemove)
+        StartTests.Command(main.bRemove)
         Assert.Equal({Path.Combine(dir, "sub")}, Targets())
 
-        Command(main.bClear)
+        StartTests.Command(main.bClear)
         Assert.Empty(Targets())
     End Sub
 
     <Fact>
     Public Sub AddRefusesEmptyMissingDriveRootAndDuplicate()
         Dim prompt As String = SelfServices.Nosa("manual_add")
-        Add(dir)
-        Assert.Equal({prompt}, Dialogs.Answer(Sub() Command(main.bAdd), "= ", "OK"))
-        Assert.Equal({prompt, SelfServices.Nosa("res_no_exist1")}, Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.Combine(dir, "none"), "OK"))
-        Assert.Equal({prompt, SelfServices.Nosa("add_drive")}, Dialogs.Answer(Sub() Command(main.bAdd), "=" & Path.GetPathRoot(dir), "OK"))
-        Add(dir)
+        StartTests.AddResource(dir)
+        Assert.Equal({prompt}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "= ", "OK"))
+        Assert.Equal({prompt, SelfServices.Nosa("res_no_exist1")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.Combine(dir, "none"), "OK"))
+        Assert.Equal({prompt, SelfServices.Nosa("add_drive")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.GetPathRoot(dir), "OK"))
+        StartTests.AddResource(dir)
 
         Assert.Equal({dir}, Targets())
     End Sub
@@ -126,10 +117,10 @@ Public Class TargetTests
     <Fact>
     Public Sub RenameOpensTheRenamerWithTheTargetsLongestPathFirst()
         Dim sub1 As String = Path.Combine(dir, "sub")
-        Add(sub1)
-        Add(Path.Combine(sub1, "c.txt"))
+        StartTests.AddResource(sub1)
+        StartTests.AddResource(Path.Combine(sub1, "c.txt"))
 
-        Dialogs.Answer(Sub() Command(main.bRename), "Cancel")
+        Dialogs.Answer(Sub() StartTests.Command(main.bRename), "Cancel")
 
         Assert.Equal({"c.txt", "sub"}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         Assert.Equal({Path.Combine(sub1, "c.txt"), sub1}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) CStr(i.Tag)))
@@ -137,6 +128,6 @@ Public Class TargetTests
 
     <Fact>
     Public Sub RenameRefusesAnEmptyTargetList()
-        Assert.Equal({SelfServices.Nosa("no_check")}, Dialogs.Answer(Sub() Command(main.bRename), "OK"))
+        Assert.Equal({SelfServices.Nosa("no_check")}, Dialogs.Answer(Sub() StartTests.Command(main.bRename), "OK"))
     End Sub
 End Class
