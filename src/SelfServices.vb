@@ -434,9 +434,7 @@ HasROM:
             idx As Integer
 
         For Each lvi As ListViewItem In tlv.Items
-            outputName = System.IO.Path.GetFileNameWithoutExtension(lvi.Text)
-            ' "*" stands for the original name without its extension.
-            outputName = pattern.Trim().Replace("*", outputName)
+            outputName = pattern.Trim()
 
             ' Digits
             outputName = outputName.Replace("#########", Format(start + idx, "000000000"))
@@ -448,11 +446,17 @@ HasROM:
             outputName = outputName.Replace("###", Format(start + idx, "000"))
             outputName = outputName.Replace("##", Format(start + idx, "00"))
             outputName = outputName.Replace("#", Format(start + idx, "0"))
+            ' "*" stands for the original name without its extension. It is put in after the
+            ' digits, so a "#" in the original name stays as it is.
+            outputName = outputName.Replace("*", System.IO.Path.GetFileNameWithoutExtension(lvi.Text))
 
             ' A pattern that ends in an extension sets the new extension, for example "*.txt".
-            ' Otherwise the original extension is kept.
-            outputExt = System.IO.Path.GetExtension(outputName)
-            outputName = System.IO.Path.GetFileNameWithoutExtension(outputName)
+            ' Otherwise, and for a pattern with no ".", the original extension is kept.
+            outputExt = String.Empty
+            If pattern.Contains(".") Then
+                outputExt = System.IO.Path.GetExtension(outputName)
+                outputName = System.IO.Path.GetFileNameWithoutExtension(outputName)
+            End If
 
             If outputExt.Length < 1 Then
                 outputExt = System.IO.Path.GetExtension(lvi.Text)

@@ -48,6 +48,13 @@ Public Class RenamerTests
         Next
         SelfServices.RenamePreview("*-#.md", 1, "NO", list)
         Assert.Equal("x-1.md", list.Items(0).SubItems(1).Text)
+
+        ' The original name keeps its inner dots, its "#" and its extension.
+        For Each name In {"my.notes.txt", "a#b.txt"}
+            list.Items(0).Text = name
+            SelfServices.RenamePreview("*_#", 1, "NO", list)
+            Assert.Equal(Path.GetFileNameWithoutExtension(name) & "_1.txt", list.Items(0).SubItems(1).Text)
+        Next
     End Sub
 
     <Fact>
