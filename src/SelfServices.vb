@@ -327,7 +327,7 @@ HasROM:
                 i = 1
                 Do
                     j = item.Length
-                    key = CDbl(j.ToString + "." + CStr(i))
+                    key = Val(j.ToString + "." + CStr(i))
                     If Not d.ContainsKey(key) Then
                         d.Add(key, item)
                         Exit Do

@@ -119,11 +119,20 @@ Public Class TargetTests
         Dim sub1 As String = Path.Combine(dir, "sub")
         StartTests.AddResource(sub1)
         StartTests.AddResource(Path.Combine(sub1, "c.txt"))
+        StartTests.AddResource(Path.Combine(dir, "a.txt"))
+        StartTests.AddResource(Path.Combine(dir, "b.log"))
 
-        Dialogs.Answer(Sub() StartTests.Command(main.bRename), "Cancel")
+        ' Paths of equal length keep their order under a culture whose "." groups thousands.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dialogs.Answer(Sub() StartTests.Command(main.bRename), "Cancel")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
 
-        Assert.Equal({"c.txt", "sub"}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
-        Assert.Equal({Path.Combine(sub1, "c.txt"), sub1}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) CStr(i.Tag)))
+        Assert.Equal({"c.txt", "b.log", "a.txt", "sub"}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({Path.Combine(sub1, "c.txt"), Path.Combine(dir, "b.log"), Path.Combine(dir, "a.txt"), sub1}, My.Forms.Renamer.tlvPreview.Items.Cast(Of ListViewItem)().Select(Function(i) CStr(i.Tag)))
     End Sub
 
     <Fact>
