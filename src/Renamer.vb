@@ -21,9 +21,9 @@ Public Class Renamer
                 End If
             End If
         Next
-        ' temps holds "|"-separated records of name:pattern:start:casecode. Every occurrence of
-        ' the current record's text is replaced by the values now shown in the controls.
-        My.Settings.temps = My.Settings.temps.Replace(current, cbTemplates.Text & ":" & tbPattern.Text.Trim & ":" & nudStart.Value & ":" & SelfServices.GetCaseCodeByIndex(cbCase.SelectedIndex))
+        ' temps holds "|"-separated records of name:pattern:start:casecode. The current record,
+        ' matched whole between its separators, is replaced by the values now shown in the controls.
+        My.Settings.temps = My.Settings.temps.Replace("|" & current & "|", "|" & cbTemplates.Text & ":" & tbPattern.Text.Trim & ":" & nudStart.Value & ":" & SelfServices.GetCaseCodeByIndex(cbCase.SelectedIndex) & "|")
         My.Settings.Save()
         SelfServices.RenamePreview(tbPattern.Text, nudStart.Value, SelfServices.GetCaseCodeByIndex(cbCase.SelectedIndex), tlvPreview)
     End Sub

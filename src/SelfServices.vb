@@ -136,6 +136,8 @@ Module SelfServices
             If Not bground Then
                 MsgBox(noNet, MsgBoxStyle.Exclamation)
             End If
+        Finally
+            wcl.Dispose()
         End Try
     End Sub
 
@@ -502,12 +504,14 @@ HasROM:
             pc.Contains("<"c) OrElse pc.Contains(">"c) Then
             MsgBox(Nosa("invalid_char"), MsgBoxStyle.Information)
             tbPattern.Text = pc.Replace("\"c, "").Replace("/"c, "").Replace(":"c, "").Replace("?"c, "").Replace(""""c, "").Replace("|"c, "").Replace("<"c, "").Replace(">"c, "")
+            pc = tbPattern.Text.Trim
         End If
 
         ' Nine is the longest run of "#" that RenamePreview replaces.
         If pc.Contains("##########") Then
             MsgBox(Nosa("sn_len"), MsgBoxStyle.Information)
             tbPattern.Text = pc.Replace("##########", "#########")
+            pc = tbPattern.Text.Trim
         End If
 
         If pc.Length > 0 AndAlso pc.Substring(0, 1) = "."c Then
