@@ -38,17 +38,17 @@ Public Class About
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         ' Nothing is inserted between the parts, so translations must carry their own trailing
         ' space.
-        Me.Text = SelfServices.Nosa("about") & "WinExt Bulk Renamer"
+        Me.Text = SelfServices.GetLangText("about") & "WinExt Bulk Renamer"
 
-        lMember.Text = SelfServices.Nosa("twes")
-        VersionLabel.Text = SelfServices.Nosa("version") & "1.0 (" & SelfServices.Nosa("build") & "011)"
-        lCopyright.Text = SelfServices.Nosa("copyright") & "2018-2020 ZaldaNor Software Limited. " & SelfServices.Nosa("rights")
-        HintToolTip.SetToolTip(pbCompLogo, SelfServices.Nosa("comp_home"))
-        HintToolTip.SetToolTip(pbProdLogo, SelfServices.Nosa("prod_home"))
+        lMember.Text = SelfServices.GetLangText("twes")
+        VersionLabel.Text = SelfServices.GetLangText("version") & "1.0 (" & SelfServices.GetLangText("build") & "011)"
+        lCopyright.Text = SelfServices.GetLangText("copyright") & "2018-2020 ZaldaNor Software Limited. " & SelfServices.GetLangText("rights")
+        HintToolTip.SetToolTip(pbCompLogo, SelfServices.GetLangText("comp_home"))
+        HintToolTip.SetToolTip(pbProdLogo, SelfServices.GetLangText("prod_home"))
 
         ' The translation key is stored in AccessibleDescription.
-        llWinExt.Text = "# " & SelfServices.Nosa(llWinExt.AccessibleDescription) & " #"
-        llDonate.Text = "# " & SelfServices.Nosa(llDonate.AccessibleDescription) & " #"
+        llWinExt.Text = "# " & SelfServices.GetLangText(llWinExt.AccessibleDescription) & " #"
+        llDonate.Text = "# " & SelfServices.GetLangText(llDonate.AccessibleDescription) & " #"
 
         ' Keeps the auto-sized logo 3 px inside the panel's right edge, e.g. 636 - 132 - 3 = 501.
         pbCompLogo.Left = MainPanel.Width - pbCompLogo.Width - 3

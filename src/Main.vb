@@ -63,7 +63,7 @@ Public Class Main
 
     Public Sub LoadLangText()
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        lVer.Text = Nosa("version") & "1.0 (" & Nosa("build") & "011)"
+        lVer.Text = GetLangText("version") & "1.0 (" & GetLangText("build") & "011)"
         ' AccessibleDescription holds the language key for a control's text, and AccessibleName
         ' holds the key for its tooltip. This walk reaches top-level controls and the direct
         ' children of Panels. A SplitContainer is not a Panel, so the buttons inside scRight get
@@ -71,19 +71,19 @@ Public Class Main
         For Each c As Control In Me.Controls
             If c.AccessibleDescription IsNot Nothing Then
                 If c.AccessibleDescription.Length > 0 Then
-                    c.Text = Nosa(c.AccessibleDescription)
+                    c.Text = GetLangText(c.AccessibleDescription)
                 End If
             End If
             If TypeOf c Is Panel Then
                 For Each d As Control In c.Controls
                     If d.AccessibleDescription IsNot Nothing Then
                         If d.AccessibleDescription.Length > 0 Then
-                            d.Text = Nosa(d.AccessibleDescription)
+                            d.Text = GetLangText(d.AccessibleDescription)
                         End If
                     End If
                     If d.AccessibleName IsNot Nothing Then
                         If d.AccessibleName.Length > 0 Then
-                            tt.SetToolTip(d, Nosa(d.AccessibleName))
+                            tt.SetToolTip(d, GetLangText(d.AccessibleName))
                         End If
                     End If
                 Next
@@ -93,7 +93,7 @@ Public Class Main
             If TypeOf c Is Button Then
                 If c.AccessibleName IsNot Nothing Then
                     If c.AccessibleName.Length > 0 Then
-                        tt.SetToolTip(c, Nosa(c.AccessibleName))
+                        tt.SetToolTip(c, GetLangText(c.AccessibleName))
                     End If
                 End If
             End If
@@ -102,7 +102,7 @@ Public Class Main
             If TypeOf c Is Button Then
                 If c.AccessibleName IsNot Nothing Then
                     If c.AccessibleName.Length > 0 Then
-                        tt.SetToolTip(c, Nosa(c.AccessibleName))
+                        tt.SetToolTip(c, GetLangText(c.AccessibleName))
                     End If
                 End If
             End If
@@ -112,38 +112,38 @@ Public Class Main
         For Each ts As ToolStripMenuItem In cmsSource.Items
             If ts.AccessibleDescription IsNot Nothing Then
                 If ts.AccessibleDescription.Length > 0 Then
-                    ts.Text = Nosa(ts.AccessibleDescription)
+                    ts.Text = GetLangText(ts.AccessibleDescription)
                 End If
             End If
         Next ts
         For Each ts As ToolStripItem In cmsTarget.Items
             If ts.AccessibleDescription IsNot Nothing Then
                 If ts.AccessibleDescription.Length > 0 Then
-                    ts.Text = Nosa(ts.AccessibleDescription)
+                    ts.Text = GetLangText(ts.AccessibleDescription)
                 End If
             End If
         Next ts
         For Each ts As ToolStripItem In cmsHelp.Items
             If ts.AccessibleDescription IsNot Nothing Then
                 If ts.AccessibleDescription.Length > 0 Then
-                    ts.Text = Nosa(ts.AccessibleDescription)
+                    ts.Text = GetLangText(ts.AccessibleDescription)
                 End If
             End If
         Next ts
-        tsmiRun.ShortcutKeyDisplayString = Nosa("dclick")
-        tsmiAbout.Text = Nosa("about") & "WinExt Bulk Renamer"
+        tsmiRun.ShortcutKeyDisplayString = GetLangText("dclick")
+        tsmiAbout.Text = GetLangText("about") & "WinExt Bulk Renamer"
         ' The sort arrow added by tlv_ColumnClick is kept when a header is relabelled, so a
         ' language switch does not lose the sort indicator.
-        chSName.Text = IIf(chSName.Text.Contains("▼"), Nosa("name") & " ▼", IIf(chSName.Text.Contains("▲"), Nosa("name") & " ▲", Nosa("name"))).ToString
-        chSSize.Text = IIf(chSSize.Text.Contains("▼"), Nosa("size") & " ▼", IIf(chSSize.Text.Contains("▲"), Nosa("size") & " ▲", Nosa("size"))).ToString
-        chSType.Text = IIf(chSType.Text.Contains("▼"), Nosa("type") & " ▼", IIf(chSType.Text.Contains("▲"), Nosa("type") & " ▲", Nosa("type"))).ToString
-        chSModified.Text = IIf(chSModified.Text.Contains("▼"), Nosa("modi_date") & " ▼", IIf(chSModified.Text.Contains("▲"), Nosa("modi_date") & " ▲", Nosa("modi_date"))).ToString
-        chSCreated.Text = IIf(chSCreated.Text.Contains("▼"), Nosa("crea_date") & " ▼", IIf(chSCreated.Text.Contains("▲"), Nosa("crea_date") & " ▲", Nosa("crea_date"))).ToString
-        chTFullPath.Text = IIf(chTFullPath.Text.Contains("▼"), Nosa("target_tip") & " ▼", IIf(chTFullPath.Text.Contains("▲"), Nosa("target_tip") & " ▲", Nosa("target_tip"))).ToString
+        chSName.Text = IIf(chSName.Text.Contains("▼"), GetLangText("name") & " ▼", IIf(chSName.Text.Contains("▲"), GetLangText("name") & " ▲", GetLangText("name"))).ToString
+        chSSize.Text = IIf(chSSize.Text.Contains("▼"), GetLangText("size") & " ▼", IIf(chSSize.Text.Contains("▲"), GetLangText("size") & " ▲", GetLangText("size"))).ToString
+        chSType.Text = IIf(chSType.Text.Contains("▼"), GetLangText("type") & " ▼", IIf(chSType.Text.Contains("▲"), GetLangText("type") & " ▲", GetLangText("type"))).ToString
+        chSModified.Text = IIf(chSModified.Text.Contains("▼"), GetLangText("modi_date") & " ▼", IIf(chSModified.Text.Contains("▲"), GetLangText("modi_date") & " ▲", GetLangText("modi_date"))).ToString
+        chSCreated.Text = IIf(chSCreated.Text.Contains("▼"), GetLangText("crea_date") & " ▼", IIf(chSCreated.Text.Contains("▲"), GetLangText("crea_date") & " ▲", GetLangText("crea_date"))).ToString
+        chTFullPath.Text = IIf(chTFullPath.Text.Contains("▼"), GetLangText("target_tip") & " ▼", IIf(chTFullPath.Text.Contains("▲"), GetLangText("target_tip") & " ▲", GetLangText("target_tip"))).ToString
         ' Tag holds the bare path, so the label can be prefixed again in the new language.
-        If lCurrentPath.Tag IsNot Nothing Then lCurrentPath.Text = Nosa("curr_path") & lCurrentPath.Tag.ToString
-        lWinExt.Text = "# " & Nosa(lWinExt.AccessibleDescription) & " #"
-        lDonate.Text = "# " & Nosa(lDonate.AccessibleDescription) & " #"
+        If lCurrentPath.Tag IsNot Nothing Then lCurrentPath.Text = GetLangText("curr_path") & lCurrentPath.Tag.ToString
+        lWinExt.Text = "# " & GetLangText(lWinExt.AccessibleDescription) & " #"
+        lDonate.Text = "# " & GetLangText(lDonate.AccessibleDescription) & " #"
         ' Both links sit 9 px left of lFB, one above the other. Their widths change with the
         ' translated text, so they are placed again here.
         lWinExt.Left = lFB.Left - 9 - lWinExt.Width
@@ -169,7 +169,7 @@ Public Class Main
             .Items.Add("简体中文")
             .Items.Add("繁體中文")
             .Items.Add("-")
-            .Items.Add(Nosa("translate"))
+            .Items.Add(GetLangText("translate"))
         End With
         Dim tsm As ToolStripMenuItem
         Dim ensure As Boolean
@@ -365,7 +365,7 @@ Public Class Main
         ' count check above keeps Substring from getting a length of -1.
         If General.InStrings(str, "Rename") Then
             If tlvTarget.Items.Count < 1 Then
-                MsgBox(Nosa("no_check"), MsgBoxStyle.Information)
+                MsgBox(GetLangText("no_check"), MsgBoxStyle.Information)
                 Exit Sub
             Else
                 For Each lvi As ListViewItem In tlvTarget.Items
@@ -378,12 +378,12 @@ Public Class Main
         ' item.
         If General.InStrings(str, "Find", "Path", "Pro", "Run") Then
             If tlvSource.Items.Count < 1 Then
-                MsgBox(Nosa("no_data"), MsgBoxStyle.Information)
+                MsgBox(GetLangText("no_data"), MsgBoxStyle.Information)
                 Exit Sub
             Else
                 If tlvSource.SelectedItems.Count < 1 Then
                     If str <> "Find" Then
-                        MsgBox(Nosa("sel_item"), MsgBoxStyle.Information)
+                        MsgBox(GetLangText("sel_item"), MsgBoxStyle.Information)
                         Exit Sub
                     End If
                 End If
@@ -398,7 +398,7 @@ Public Class Main
             Case "Find"
                 ' A cancelled InputBox returns an empty string, so nothing happens. Characters
                 ' such as ? # [ in the input act as Like wildcards.
-                Dim stin As String = InputBox(Nosa("find_input_res1")).Trim.ToLower
+                Dim stin As String = InputBox(GetLangText("find_input_res1")).Trim.ToLower
                 If stin.Length > 0 Then
                     ' The old selection is cleared so only matches stay selected. Checking a match
                     ' also adds it to the target list through tlvSource_ItemChecked.
@@ -434,7 +434,7 @@ Public Class Main
                     sent &= lvi.Tag.ToString & vbCrLf
                 Next lvi
                 Clipboard.SetText(sent)
-                MsgBox(Nosa("copied_path"), MsgBoxStyle.Information)
+                MsgBox(GetLangText("copied_path"), MsgBoxStyle.Information)
             Case "Pro"
                 For Each lvi As ListViewItem In tlvSource.SelectedItems
                     If FileIO.FileSystem.FileExists(lvi.Tag.ToString) OrElse FileIO.FileSystem.DirectoryExists(lvi.Tag.ToString) Then TFile.ShowProperty(Me.Handle, lvi.Tag.ToString)
@@ -450,13 +450,13 @@ Public Class Main
                 Next lvit
                 tlvTarget.EndUpdate()
             Case "Add"
-                Dim res As String = InputBox(Nosa("manual_add")).Trim
+                Dim res As String = InputBox(GetLangText("manual_add")).Trim
                 If res.Length < 1 Then Exit Sub
                 If Not FileIO.FileSystem.FileExists(res) AndAlso Not FileIO.FileSystem.DirectoryExists(res) Then
-                    MsgBox(Nosa("res_no_exist1"), MsgBoxStyle.Information)
+                    MsgBox(GetLangText("res_no_exist1"), MsgBoxStyle.Information)
                     Exit Sub
                 ElseIf res.Length < 4 Then
-                    MsgBox(Nosa("add_drive"), MsgBoxStyle.Information)
+                    MsgBox(GetLangText("add_drive"), MsgBoxStyle.Information)
                     Exit Sub
                 Else
                     ' The trailing backslash is dropped so the duplicate check compares the same
@@ -562,7 +562,7 @@ Public Class Main
         ' A drive or folder that has gone is removed from the tree. Children are loaded only when
         ' a node has none yet, so a folder without subfolders is scanned again on each selection.
         If Not FileIO.FileSystem.DirectoryExists(e.Node.Name) Then
-            MsgBox(Nosa("no_removed") & vbCrLf & e.Node.Name, MsgBoxStyle.Information)
+            MsgBox(GetLangText("no_removed") & vbCrLf & e.Node.Name, MsgBoxStyle.Information)
             tv.SelectedNode.Remove()
         ElseIf e.Node.Nodes.Count <= 0 Then
             Dim fscx As New FileSystemObject
@@ -686,7 +686,7 @@ Public Class Main
                 OpenRes(My.Settings.u_translate)
             Case "tsmiCheckVersion"
                 ' lProgress is shown while the manual check runs and hidden afterward.
-                WaitPrompt(Nosa("checking_new"), Me, lProgress)
+                WaitPrompt(GetLangText("checking_new"), Me, lProgress)
                 CheckLatestVer(False)
                 AfterPrompt(Me, lProgress)
             Case "tsmiRecommend"
@@ -777,7 +777,7 @@ Public Class Main
             ' This is compared at run time with the current language's text, the same text
             ' LoadLangText gave the last item. Picking it opens the translation page and leaves
             ' the language unchanged.
-            Case Nosa("translate")
+            Case GetLangText("translate")
                 OpenRes(My.Settings.u_translate)
         End Select
         My.Settings.Save()

@@ -77,12 +77,12 @@ Public Class Renamer
         Dim message As String = String.Empty ' For any purposes
         Select Case CType(sender, Control).Name
             Case "bAdd"
-                message = SelfServices.InputTemplateName(SelfServices.Nosa("my_temp"), "N")
+                message = SelfServices.InputTemplateName(SelfServices.GetLangText("my_temp"), "N")
                 If message.Length < 1 Then Exit Select
                 ' Items.Add returns the new index. No record exists yet, so selecting it loads
                 ' nothing.
                 cbTemplates.SelectedIndex = cbTemplates.Items.Add(message)
-                tbPattern.Text = SelfServices.Nosa("nn1") & "_##"
+                tbPattern.Text = SelfServices.GetLangText("nn1") & "_##"
                 nudStart.Value = 1
                 cbCase.SelectedIndex = 0
                 ' The record is appended after the controls are reset, so it stores the defaults
@@ -92,9 +92,9 @@ Public Class Renamer
             Case "bRemove"
                 ' At least one template is always kept.
                 If cbTemplates.Items.Count < 2 Then
-                    MsgBox(SelfServices.Nosa("keep_temp"), MsgBoxStyle.Information)
+                    MsgBox(SelfServices.GetLangText("keep_temp"), MsgBoxStyle.Information)
                 Else
-                    If MsgBox(SelfServices.Nosa("ask_remove_temp") & vbNewLine & cbTemplates.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
+                    If MsgBox(SelfServices.GetLangText("ask_remove_temp") & vbNewLine & cbTemplates.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                         ' This only matches while the controls still hold exactly the stored
                         ' values and the record is preceded by "|".
                         My.Settings.temps = My.Settings.temps.Replace("|" & cbTemplates.Text & ":" & tbPattern.Text.Trim & ":" & nudStart.Value & ":" & _
@@ -113,7 +113,7 @@ Public Class Renamer
                 My.Settings.Save()
                 cbTemplates.Items(cbTemplates.SelectedIndex) = message
             Case "bReset"
-                If MsgBox(SelfServices.Nosa("reset_temp"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
+                If MsgBox(SelfServices.GetLangText("reset_temp"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                     My.Settings.temps = My.Settings.preset_renamers
                     My.Settings.Save()
                     ' This reloads the translated texts and the template list from the preset
@@ -121,22 +121,22 @@ Public Class Renamer
                     Me_Load(Me, New System.EventArgs)
                 End If
             Case "bOK"
-                If MsgBox(SelfServices.Nosa("do_rename"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
+                If MsgBox(SelfServices.GetLangText("do_rename"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                     message = tbPattern.Text.Trim
                     If message.Length < 1 Then
-                        MsgBox(SelfServices.Nosa("input_pattern"), MsgBoxStyle.Information)
+                        MsgBox(SelfServices.GetLangText("input_pattern"), MsgBoxStyle.Information)
                         Exit Sub
                     End If
                     ' Renaming goes ahead without asking when the pattern ends in "." or has no
                     ' "." at all. Otherwise the pattern carries an extension part, so the user
                     ' confirms the change of extension first.
                     If message.Substring(message.Length - 1) = "." OrElse Not message.Contains(".") OrElse _
-                    MsgBox(SelfServices.Nosa("change_ext"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
+                    MsgBox(SelfServices.GetLangText("change_ext"), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
 
                         ' A pattern of "*" or "*." with no case rule yields the same names, so
                         ' nothing is renamed.
                         If (message = "*" OrElse message = "*.") AndAlso cbCase.SelectedIndex = 0 Then
-                            MsgBox(SelfServices.Nosa("no_change1"), MsgBoxStyle.Information)
+                            MsgBox(SelfServices.GetLangText("no_change1"), MsgBoxStyle.Information)
                             tbPattern.Select()
                             Exit Sub
                         End If
@@ -179,10 +179,10 @@ Public Class Renamer
                             For Each errormes As String In errors
                                 message &= errormes & vbNewLine
                             Next
-                            MsgBox(message & "--------------------------------------------------------------" & vbNewLine & SelfServices.Nosa("cannot_rename1") & vbNewLine & "--------------------------------------------------------------" & _
-                                   vbNewLine & SelfServices.Nosa("copy_info1"), MsgBoxStyle.Information)
+                            MsgBox(message & "--------------------------------------------------------------" & vbNewLine & SelfServices.GetLangText("cannot_rename1") & vbNewLine & "--------------------------------------------------------------" & _
+                                   vbNewLine & SelfServices.GetLangText("copy_info1"), MsgBoxStyle.Information)
                         Else
-                            MsgBox(SelfServices.Nosa("renamed_succ"), MsgBoxStyle.Information)
+                            MsgBox(SelfServices.GetLangText("renamed_succ"), MsgBoxStyle.Information)
                         End If
                     End If
                 End If
@@ -190,26 +190,26 @@ Public Class Renamer
     End Sub
     Private Sub LoadLangText()
         If Not Strings.LCase(startPath) Like "*debug" Then On Error Resume Next
-        Me.Text = SelfServices.Nosa(Me.AccessibleDescription)
+        Me.Text = SelfServices.GetLangText(Me.AccessibleDescription)
         For Each ctrl As Control In Me.Controls
             ' AccessibleDescription holds a text key and AccessibleName a tooltip key. The icon
             ' buttons have an empty description, so their text is left as it is.
-            If ctrl.AccessibleDescription IsNot Nothing AndAlso ctrl.AccessibleDescription.Length > 0 Then ctrl.Text = SelfServices.Nosa(ctrl.AccessibleDescription)
-            If ctrl.AccessibleName IsNot Nothing AndAlso ctrl.AccessibleName.Length > 0 Then tt.SetToolTip(ctrl, SelfServices.Nosa(ctrl.AccessibleName))
+            If ctrl.AccessibleDescription IsNot Nothing AndAlso ctrl.AccessibleDescription.Length > 0 Then ctrl.Text = SelfServices.GetLangText(ctrl.AccessibleDescription)
+            If ctrl.AccessibleName IsNot Nothing AndAlso ctrl.AccessibleName.Length > 0 Then tt.SetToolTip(ctrl, SelfServices.GetLangText(ctrl.AccessibleName))
         Next
         With Me.cbCase.Items
             .Clear()
-            .Add(Nosa("no_change"))
-            .Add(Nosa("upper_first"))
-            .Add(Nosa("filename_lower"))
-            .Add(Nosa("ext_lower"))
-            .Add(Nosa("both_lower"))
-            .Add(Nosa("filename_upper"))
-            .Add(Nosa("ext_upper"))
-            .Add(Nosa("both_upper"))
+            .Add(GetLangText("no_change"))
+            .Add(GetLangText("upper_first"))
+            .Add(GetLangText("filename_lower"))
+            .Add(GetLangText("ext_lower"))
+            .Add(GetLangText("both_lower"))
+            .Add(GetLangText("filename_upper"))
+            .Add(GetLangText("ext_upper"))
+            .Add(GetLangText("both_upper"))
         End With
-        Me.chCurrentName.Text = Nosa("curr_name")
-        Me.chNewName.Text = Nosa("nn")
+        Me.chCurrentName.Text = GetLangText("curr_name")
+        Me.chNewName.Text = GetLangText("nn")
 
         ' Rearrange label control
         Dim i As Integer = lTemp.Width

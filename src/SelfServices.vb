@@ -10,7 +10,7 @@ Module SelfServices
     ''' </summary>
     ''' <param name="entry">the lang string</param>
     ''' <returns>The output text for the input key</returns>
-    Public Function Nosa(ByVal entry As String) As String
+    Public Function GetLangText(ByVal entry As String) As String
         ' Errors are skipped only when the start path does not end in "Debug"; in a Debug folder
         ' they surface. Every routine here that has this line follows the same rule.
         If Not startPath Like "*Debug" Then On Error Resume Next
@@ -93,8 +93,8 @@ Module SelfServices
     Sub CheckLatestVer(Optional ByVal bground As Boolean = False)
         Dim Remote_Source As String = String.Empty
         Dim wcl As WebClient = New WebClient
-        Dim noNet As String = Nosa("cannot_connect") & vbCrLf & vbCrLf &
-            Nosa("set_proxy")
+        Dim noNet As String = GetLangText("cannot_connect") & vbCrLf & vbCrLf &
+            GetLangText("set_proxy")
 
         If bground Then
             Main.lNews.Visible = False
@@ -110,11 +110,11 @@ Module SelfServices
                 ' comparison.
                 If Remote_Source <> "1.0" Then
                     If bground Then
-                        Main.lNews.Text = Nosa("new_ver") & "v" & Remote_Source
+                        Main.lNews.Text = GetLangText("new_ver") & "v" & Remote_Source
                         Main.lNews.Visible = True
                     Else
                         If MsgBox(
-                            Nosa("new_ver_found"),
+                            GetLangText("new_ver_found"),
                             CUInt(MsgBoxStyle.Question + MsgBoxStyle.OkCancel) + MsgBoxStyle.MsgBoxSetForeground) =
                             MsgBoxResult.Ok Then
                             OpenRes(My.Settings.u_updates)
@@ -124,7 +124,7 @@ Module SelfServices
                     End If
                 Else
                     If Not bground Then
-                        MsgBox(Nosa("no_new_ver"), MsgBoxStyle.Information)
+                        MsgBox(GetLangText("no_new_ver"), MsgBoxStyle.Information)
                     End If
                 End If
             Else ' size error
@@ -183,9 +183,9 @@ Module SelfServices
             ' Only exactly one byte uses the singular text; zero and negative sizes fall to the
             ' plural.
             Case 1L
-                tempSize = Format(originalSize, "#,0") & Nosa("byte")
+                tempSize = Format(originalSize, "#,0") & GetLangText("byte")
             Case Else
-                tempSize = Format(originalSize, "#,0") & Nosa("bytes")
+                tempSize = Format(originalSize, "#,0") & GetLangText("bytes")
         End Select
 
         IntelligentSize = tempSize
@@ -230,7 +230,7 @@ Module SelfServices
         Return False
 
 HasROM:
-        MsgBox(Nosa("rom") & vbCrLf & romPath, MsgBoxStyle.Exclamation)
+        MsgBox(GetLangText("rom") & vbCrLf & romPath, MsgBoxStyle.Exclamation)
 
         Return True
     End Function
@@ -252,7 +252,7 @@ HasROM:
             Exit Sub
         End If
 
-        Main.lCurrentPath.Text = Nosa("curr_path") & path
+        Main.lCurrentPath.Text = GetLangText("curr_path") & path
         Main.lCurrentPath.Tag = path
 
         Dim srcFolder As Folder = New FileSystemObjectClass().GetFolder(path), _
@@ -377,19 +377,19 @@ HasROM:
         Dim input As String = String.Empty
 
         Do
-            input = InputBox(Nosa("input_tmp_name"), , defaultName).Trim()
+            input = InputBox(GetLangText("input_tmp_name"), , defaultName).Trim()
 
             If input.Length < 1 Then Exit Do
 
             If input.Contains("|") Then
-                MsgBox(Nosa("tmp_name"), vbInformation)
+                MsgBox(GetLangText("tmp_name"), vbInformation)
             ElseIf input.Contains(":") Then
-                MsgBox(Nosa("tmp_name1"), vbInformation)
+                MsgBox(GetLangText("tmp_name1"), vbInformation)
             ElseIf input.ToLower = Renamer.cbTemplates.Text.ToLower AndAlso action = "R" Then
                 input = ""
                 Exit Do
             ElseIf Renamer.cbTemplates.FindStringExact(input) > -1 Then
-                MsgBox(Nosa("temp_exist"), vbInformation)
+                MsgBox(GetLangText("temp_exist"), vbInformation)
             Else
                 Exit Do
             End If
@@ -502,20 +502,20 @@ HasROM:
             pc.Contains(":"c) OrElse pc.Contains("?"c) OrElse _
             pc.Contains(""""c) OrElse tbPattern.Text.Contains("|"c) OrElse _
             pc.Contains("<"c) OrElse pc.Contains(">"c) Then
-            MsgBox(Nosa("invalid_char"), MsgBoxStyle.Information)
+            MsgBox(GetLangText("invalid_char"), MsgBoxStyle.Information)
             tbPattern.Text = pc.Replace("\"c, "").Replace("/"c, "").Replace(":"c, "").Replace("?"c, "").Replace(""""c, "").Replace("|"c, "").Replace("<"c, "").Replace(">"c, "")
             pc = tbPattern.Text.Trim
         End If
 
         ' Nine is the longest run of "#" that RenamePreview replaces.
         If pc.Contains("##########") Then
-            MsgBox(Nosa("sn_len"), MsgBoxStyle.Information)
+            MsgBox(GetLangText("sn_len"), MsgBoxStyle.Information)
             tbPattern.Text = pc.Replace("##########", "#########")
             pc = tbPattern.Text.Trim
         End If
 
         If pc.Length > 0 AndAlso pc.Substring(0, 1) = "."c Then
-            MsgBox(Nosa("only_extension"), MsgBoxStyle.Information)
+            MsgBox(GetLangText("only_extension"), MsgBoxStyle.Information)
             tbPattern.Text = pc.Substring(1)
         End If
     End Sub

@@ -43,7 +43,7 @@ Public Class BrowseTests
 
         Dim shown = Dialogs.Answer(Sub() main.tv.SelectedNode = tn, "OK")
 
-        Assert.Equal({SelfServices.Nosa("no_removed") & vbCrLf & gone}, shown)
+        Assert.Equal({SelfServices.GetLangText("no_removed") & vbCrLf & gone}, shown)
         Assert.Empty(main.tv.Nodes.Find(gone, False))
     End Sub
 

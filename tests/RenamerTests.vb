@@ -71,13 +71,13 @@ Public Class RenamerTests
 
     <Fact>
     Public Sub PatternCheckRemovesForbiddenCharactersATenthSerialDigitAndALeadingDot()
-        Assert.Equal({SelfServices.Nosa("invalid_char")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = "a<b>:c?""d|e/f\g", "OK"))
+        Assert.Equal({SelfServices.GetLangText("invalid_char")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = "a<b>:c?""d|e/f\g", "OK"))
         Assert.Equal("abcdefg", renamer.tbPattern.Text)
 
-        Assert.Equal({SelfServices.Nosa("sn_len")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = "*##########", "OK"))
+        Assert.Equal({SelfServices.GetLangText("sn_len")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = "*##########", "OK"))
         Assert.Equal("*#########", renamer.tbPattern.Text)
 
-        Assert.Equal({SelfServices.Nosa("only_extension")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = ".txt", "OK"))
+        Assert.Equal({SelfServices.GetLangText("only_extension")}, Dialogs.Answer(Sub() renamer.tbPattern.Text = ".txt", "OK"))
         Assert.Equal("txt", renamer.tbPattern.Text)
     End Sub
 
@@ -105,14 +105,14 @@ Public Class RenamerTests
 
     <Fact>
     Public Sub TemplateNamesAreCheckedAndTheLastTemplateStays()
-        Dim prompt As String = SelfServices.Nosa("input_tmp_name")
-        Assert.Equal({prompt, SelfServices.Nosa("tmp_name"), prompt, SelfServices.Nosa("tmp_name1"), prompt, SelfServices.Nosa("temp_exist"), prompt},
+        Dim prompt As String = SelfServices.GetLangText("input_tmp_name")
+        Assert.Equal({prompt, SelfServices.GetLangText("tmp_name"), prompt, SelfServices.GetLangText("tmp_name1"), prompt, SelfServices.GetLangText("temp_exist"), prompt},
                      Click(renamer.bAdd, "=a|b", "OK", "=a:b", "OK", "=Add SN", "OK", "= "))
         Assert.Equal(2, renamer.cbTemplates.Items.Count)
 
         renamer.cbTemplates.SelectedIndex = 1
         Click(renamer.bRemove, "Yes")
-        Assert.Equal({SelfServices.Nosa("keep_temp")}, Click(renamer.bRemove, "OK"))
+        Assert.Equal({SelfServices.GetLangText("keep_temp")}, Click(renamer.bRemove, "OK"))
         Assert.Equal({"New name"}, renamer.cbTemplates.Items.Cast(Of String)())
     End Sub
 
@@ -120,7 +120,7 @@ Public Class RenamerTests
     Public Sub OkRenamesFilesAndFoldersAndUpdatesTheTargetList()
         renamer.tbPattern.Text = "*_##"
 
-        Assert.Equal({SelfServices.Nosa("do_rename"), SelfServices.Nosa("renamed_succ")}, Click(renamer.bOK, "Yes", "OK"))
+        Assert.Equal({SelfServices.GetLangText("do_rename"), SelfServices.GetLangText("renamed_succ")}, Click(renamer.bOK, "Yes", "OK"))
 
         Assert.True(File.Exists(Path.Combine(dir, "sub_04", "c_01.txt")))
         Assert.True(File.Exists(Path.Combine(dir, "b_02.log")))
@@ -131,13 +131,13 @@ Public Class RenamerTests
     <Fact>
     Public Sub OkRefusesEmptyPatternUnconfirmedExtensionAndNoChange()
         renamer.tbPattern.Text = " "
-        Assert.Equal({SelfServices.Nosa("do_rename"), SelfServices.Nosa("input_pattern")}, Click(renamer.bOK, "Yes", "OK"))
+        Assert.Equal({SelfServices.GetLangText("do_rename"), SelfServices.GetLangText("input_pattern")}, Click(renamer.bOK, "Yes", "OK"))
 
         renamer.tbPattern.Text = "*.dat"
-        Assert.Equal({SelfServices.Nosa("do_rename"), SelfServices.Nosa("change_ext")}, Click(renamer.bOK, "Yes", "No"))
+        Assert.Equal({SelfServices.GetLangText("do_rename"), SelfServices.GetLangText("change_ext")}, Click(renamer.bOK, "Yes", "No"))
 
         renamer.tbPattern.Text = "*"
-        Assert.Equal({SelfServices.Nosa("do_rename"), SelfServices.Nosa("no_change1")}, Click(renamer.bOK, "Yes", "OK"))
+        Assert.Equal({SelfServices.GetLangText("do_rename"), SelfServices.GetLangText("no_change1")}, Click(renamer.bOK, "Yes", "OK"))
         Assert.True(File.Exists(Path.Combine(dir, "a.txt")))
     End Sub
 
@@ -149,7 +149,7 @@ Public Class RenamerTests
         Dim shown = Click(renamer.bOK, "Yes", "OK")
 
         Assert.StartsWith(Path.Combine(dir, "b.log") & vbCrLf & "---", shown(1))
-        Assert.Contains(SelfServices.Nosa("cannot_rename1"), shown(1))
+        Assert.Contains(SelfServices.GetLangText("cannot_rename1"), shown(1))
         Assert.True(File.Exists(Path.Combine(dir, "a_3.txt")))
     End Sub
 End Class

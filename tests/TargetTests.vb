@@ -45,16 +45,16 @@ Public Class TargetTests
 
         Dim shown = Dialogs.Answer(Sub() StartTests.Command(main.bPath), "OK")
 
-        Assert.Equal({SelfServices.Nosa("copied_path")}, shown)
+        Assert.Equal({SelfServices.GetLangText("copied_path")}, shown)
         Assert.Equal(Path.Combine(dir, "a.txt") & vbCrLf & Path.Combine(dir, "sub") & vbCrLf, Clipboard.GetText())
     End Sub
 
     <Fact>
     Public Sub SourceCommandsRefuseAnEmptyListOrNoSelection()
-        Assert.Equal({SelfServices.Nosa("sel_item")}, Dialogs.Answer(Sub() StartTests.Command(main.bPath), "OK"))
+        Assert.Equal({SelfServices.GetLangText("sel_item")}, Dialogs.Answer(Sub() StartTests.Command(main.bPath), "OK"))
 
         main.tlvSource.Items.Clear()
-        Assert.Equal({SelfServices.Nosa("no_data")}, Dialogs.Answer(Sub() StartTests.Command(main.bRun), "OK"))
+        Assert.Equal({SelfServices.GetLangText("no_data")}, Dialogs.Answer(Sub() StartTests.Command(main.bRun), "OK"))
     End Sub
 
     <Fact>
@@ -88,11 +88,11 @@ Public Class TargetTests
 
     <Fact>
     Public Sub AddRefusesEmptyMissingDriveRootAndDuplicate()
-        Dim prompt As String = SelfServices.Nosa("manual_add")
+        Dim prompt As String = SelfServices.GetLangText("manual_add")
         StartTests.AddResource(dir)
         Assert.Equal({prompt}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "= ", "OK"))
-        Assert.Equal({prompt, SelfServices.Nosa("res_no_exist1")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.Combine(dir, "none"), "OK"))
-        Assert.Equal({prompt, SelfServices.Nosa("add_drive")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.GetPathRoot(dir), "OK"))
+        Assert.Equal({prompt, SelfServices.GetLangText("res_no_exist1")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.Combine(dir, "none"), "OK"))
+        Assert.Equal({prompt, SelfServices.GetLangText("add_drive")}, Dialogs.Answer(Sub() StartTests.Command(main.bAdd), "=" & Path.GetPathRoot(dir), "OK"))
         StartTests.AddResource(dir)
 
         Assert.Equal({dir}, Targets())
@@ -100,7 +100,7 @@ Public Class TargetTests
 
     <Fact>
     Public Sub ColumnClickSortsWithAnArrowThatTogglesAndSurvivesALanguageSwitch()
-        main.tlvSource.Columns(0).Text = SelfServices.Nosa("name")
+        main.tlvSource.Columns(0).Text = SelfServices.GetLangText("name")
         main.tlvSource.Sorting = SortOrder.Ascending
         StartTests.Handle(main, "tlv_ColumnClick", main.tlvSource, New ColumnClickEventArgs(0))
         Assert.Equal({"sub", "b.log", "a.txt"}, main.tlvSource.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
@@ -137,6 +137,6 @@ Public Class TargetTests
 
     <Fact>
     Public Sub RenameRefusesAnEmptyTargetList()
-        Assert.Equal({SelfServices.Nosa("no_check")}, Dialogs.Answer(Sub() StartTests.Command(main.bRename), "OK"))
+        Assert.Equal({SelfServices.GetLangText("no_check")}, Dialogs.Answer(Sub() StartTests.Command(main.bRename), "OK"))
     End Sub
 End Class
