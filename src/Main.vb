@@ -8,7 +8,7 @@ Public Class Main
     ''' This dispatches on the sender's Name, so renaming a control in the designer silently breaks
     ''' its link.
     ''' </summary>
-    Private Sub Something_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lNews.Click, lLogo.Click, lEFN.Click, lCompLogo.Click, lLang.Click, lFB.Click, lTwitter.Click, lMenu.Click
+    Private Sub Labels_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lNews.Click, lLogo.Click, lEFN.Click, lCompLogo.Click, lLang.Click, lFB.Click, lTwitter.Click, lMenu.Click
         ' Errors are swallowed only when startPath does not end in "Debug", so a debug run stops
         ' on the first exception while other runs skip the failing statement and carry on. Every
         ' handler here repeats this line except tv_AfterSelect.
@@ -512,13 +512,13 @@ Public Class Main
         End If
     End Sub
 
-    Private Sub scBO_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles scLeft.SplitterMoved
+    Private Sub scLeft_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles scLeft.SplitterMoved
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         tlvSource.Width = scRight.ClientSize.Width + 2
         tlvTarget.Width = tlvSource.Width
     End Sub
 
-    Private Sub scBORight_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles scRight.SplitterMoved
+    Private Sub scRight_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles scRight.SplitterMoved
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         tlvSource.Height = scRight.Panel1.ClientSize.Height - tlvSource.Top + 1
         tlvTarget.Height = scRight.Panel2.ClientSize.Height - tlvTarget.Top + 1

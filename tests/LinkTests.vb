@@ -12,8 +12,8 @@ Public Class LinkTests
         Try
             Dim opened = Dialogs.Opened(
                 Sub()
-                    StartTests.Handle(main, "Something_Click", main.lCompLogo, EventArgs.Empty)
-                    StartTests.Handle(main, "Something_Click", main.lFB, EventArgs.Empty)
+                    StartTests.Handle(main, "Labels_Click", main.lCompLogo, EventArgs.Empty)
+                    StartTests.Handle(main, "Labels_Click", main.lFB, EventArgs.Empty)
                     StartTests.Handle(main, "cmsHelp_ItemClicked", main.cmsHelp, New ToolStripItemClickedEventArgs(main.tsmiFree))
                     StartTests.Handle(main, "Me_KeyUp", main, New KeyEventArgs(Keys.F1))
                     main.lWinExt_Click(main, EventArgs.Empty)
