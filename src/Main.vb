@@ -398,15 +398,15 @@ Public Class Main
             Case "Find"
                 ' A cancelled InputBox returns an empty string, so nothing happens. Characters
                 ' such as ? # [ in the input act as Like wildcards.
-                Dim stin As String = InputBox(GetLangText("find_input_res1")).Trim.ToLower
-                If stin.Length > 0 Then
+                Dim search As String = InputBox(GetLangText("find_input_res1")).Trim.ToLower
+                If search.Length > 0 Then
                     ' The old selection is cleared so only matches stay selected. Checking a match
                     ' also adds it to the target list through tlvSource_ItemChecked.
                     For Each lvi As ListViewItem In tlvSource.SelectedItems
                         lvi.Selected = False
                     Next lvi
                     For Each lvi As ListViewItem In tlvSource.Items
-                        If lvi.Text.ToLower Like "*" & stin & "*" Then
+                        If lvi.Text.ToLower Like "*" & search & "*" Then
                             lvi.Selected = True
                             lvi.Checked = True
                         End If
@@ -565,20 +565,20 @@ Public Class Main
             MsgBox(GetLangText("no_removed") & vbCrLf & e.Node.Name, MsgBoxStyle.Information)
             tv.SelectedNode.Remove()
         ElseIf e.Node.Nodes.Count <= 0 Then
-            Dim fscx As New FileSystemObject
-            Dim cou As Integer
-            Dim fd As Folder = fscx.GetFolder(e.Node.Name)
+            Dim fso As New FileSystemObject
+            Dim count As Integer
+            Dim fd As Folder = fso.GetFolder(e.Node.Name)
             Dim accessible As Boolean = True
             ' Counting subfolders and files checks access. A folder that throws here is left
             ' unexpanded, but its contents are still passed to LoadSource.
             Try
-                cou = fd.SubFolders.Count
+                count = fd.SubFolders.Count
             Catch ex As Exception
                 accessible = False
             End Try
             If accessible Then
                 Try
-                    cou = fd.Files.Count
+                    count = fd.Files.Count
                 Catch ex As Exception
                     accessible = False
                 End Try

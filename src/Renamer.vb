@@ -11,9 +11,9 @@ Public Class Renamer
         If _loading = True Then Exit Sub
         If CType(sender, Control).Name = "tbPattern" Then SelfServices.CheckPattern(tbPattern)
 
-        Dim as1() As String = Split(My.Settings.temps, "|")
+        Dim records() As String = Split(My.Settings.temps, "|")
         Dim current As String = String.Empty
-        For Each temp As String In as1
+        For Each temp As String In records
             If temp.Length > 0 Then
                 If cbTemplates.Text = temp.Split(":")(0) Then
                     current = temp
@@ -33,8 +33,8 @@ Public Class Renamer
         ' Load template
         _loading = True
         cbTemplates.Items.Clear()
-        Dim as1() As String = Split(My.Settings.temps, "|")
-        For Each temp As String In as1
+        Dim records() As String = Split(My.Settings.temps, "|")
+        For Each temp As String In records
             ' The name is the first field of each record. Empty segments left by a trailing "|"
             ' are skipped.
             If temp.Length > 0 Then cbTemplates.Items.Add(temp.Split(":")(0))
@@ -48,9 +48,9 @@ Public Class Renamer
     Private _loading As Boolean
     Private Sub cbTemplates_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTemplates.SelectedIndexChanged
         If Not Strings.LCase(startPath) Like "*debug" Then On Error Resume Next
-        Dim as1() As String = Split(My.Settings.temps, "|")
+        Dim records() As String = Split(My.Settings.temps, "|")
         Dim temp() As String
-        For Each temp_s As String In as1
+        For Each temp_s As String In records
             temp = temp_s.Split(":")
             If temp(0) = cbTemplates.Text Then
                 tbPattern.Text = temp(1)
