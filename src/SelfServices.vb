@@ -115,7 +115,7 @@ Module SelfServices
                     Else
                         If MsgBox(
                             GetLangText("new_ver_found"),
-                            CUInt(MsgBoxStyle.Question + MsgBoxStyle.OkCancel) + MsgBoxStyle.MsgBoxSetForeground) =
+                            MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) =
                             MsgBoxResult.Ok Then
                             OpenRes(My.Settings.u_updates)
                             OpenRes(My.Settings.u_installer)
@@ -311,8 +311,6 @@ HasROM:
     Sub RenameResources(res As String)
         If Not startPath Like "*Debug" Then On Error Resume Next
 
-        Dim mainF As Main = Main
-
         ' One item on an optical disc refuses the whole batch.
         If HasROMResources(res) Then Exit Sub
 
@@ -360,8 +358,7 @@ HasROM:
         ' selection handler.
         Renamer.ShowDialog()
 
-        mainF.tv_AfterSelect(Main, New TreeViewEventArgs(mainF.tv.SelectedNode))
-        mainF = Nothing
+        Main.tv_AfterSelect(Main, New TreeViewEventArgs(Main.tv.SelectedNode))
     End Sub
 
     ''' <summary>
