@@ -41,8 +41,8 @@ Public Class About
         Me.Text = SelfServices.GetLangText("about") & "WinExt Bulk Renamer"
 
         lMember.Text = SelfServices.GetLangText("twes")
-        VersionLabel.Text = SelfServices.GetLangText("version") & "1.0 (" & SelfServices.GetLangText("build") & "011)"
-        lCopyright.Text = SelfServices.GetLangText("copyright") & "2018-2020 ZaldaNor Software Limited. " & SelfServices.GetLangText("rights")
+        VersionLabel.Text = SelfServices.GetLangText("version") & Declarer.MAIN_VER & " (" & SelfServices.GetLangText("build") & Declarer.BUILD_VER & ")"
+        lCopyright.Text = SelfServices.GetLangText("copyright") & Declarer.COPYRIGHT & " ZaldaNor Software Limited. " & SelfServices.GetLangText("rights")
         HintToolTip.SetToolTip(pbCompLogo, SelfServices.GetLangText("comp_home"))
         HintToolTip.SetToolTip(pbProdLogo, SelfServices.GetLangText("prod_home"))
 

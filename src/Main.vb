@@ -63,7 +63,7 @@ Public Class Main
 
     Public Sub LoadLangText()
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        lVer.Text = GetLangText("version") & "1.0 (" & GetLangText("build") & "011)"
+        lVer.Text = GetLangText("version") & Declarer.MAIN_VER & " (" & GetLangText("build") & Declarer.BUILD_VER & ")"
         ' AccessibleDescription holds the language key for a control's text, and AccessibleName
         ' holds the key for its tooltip. This walk reaches top-level controls and the direct
         ' children of Panels. A SplitContainer is not a Panel, so the buttons inside scRight get
@@ -146,8 +146,8 @@ Public Class Main
         lDonate.Text = "# " & GetLangText(lDonate.AccessibleDescription) & " #"
         ' Both links sit 9 px left of lFB, one above the other. Their widths change with the
         ' translated text, so they are placed again here.
-        lWinExt.Left = lFB.Left - 9 - lWinExt.Width
-        lDonate.Left = lFB.Left - 9 - lDonate.Width
+        lWinExt.Left = lFB.Left - Declarer.BaseSpacing - lWinExt.Width
+        lDonate.Left = lFB.Left - Declarer.BaseSpacing - lDonate.Width
         ' The native language names here must match the Case labels in cmsLangs_ItemClicked
         ' exactly, because the chosen language is found by item text. Add("-") creates a
         ' separator, which the TypeOf checks below skip.
@@ -731,12 +731,12 @@ Public Class Main
         ' The icons are laid out right to left with 9 px gaps. For a client width of 899, lMenu is
         ' at 858, lLang at 817, lTwitter at 776 and lFB at 735. lLang uses lMenu.Width, which
         ' works only while both are 32 px wide.
-        lMenu.Left = ClientSize.Width - 9 - lMenu.Width
-        lLang.Left = lMenu.Left - 9 - lMenu.Width
-        lTwitter.Left = lLang.Left - 9 - lLang.Width
-        lFB.Left = lTwitter.Left - 9 - lTwitter.Width
-        lWinExt.Left = lFB.Left - 9 - lWinExt.Width
-        lDonate.Left = lFB.Left - 9 - lDonate.Width
+        lMenu.Left = ClientSize.Width - Declarer.BaseSpacing - lMenu.Width
+        lLang.Left = lMenu.Left - Declarer.BaseSpacing - lMenu.Width
+        lTwitter.Left = lLang.Left - Declarer.BaseSpacing - lLang.Width
+        lFB.Left = lTwitter.Left - Declarer.BaseSpacing - lTwitter.Width
+        lWinExt.Left = lFB.Left - Declarer.BaseSpacing - lWinExt.Width
+        lDonate.Left = lFB.Left - Declarer.BaseSpacing - lDonate.Width
     End Sub
 
     Private Sub cmsLangs_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsLangs.ItemClicked

@@ -218,20 +218,20 @@ Public Class Renamer
         If lCase.Width > i Then i = lCase.Width
         ' This sets a 9 px margin. For example, label widths 57, 45, 58 and 32 give i = 58 + 9 =
         ' 67. The labels are right-aligned to x = 67, and the inputs start at x = 76.
-        i += 9
+        i += BaseSpacing
         lTemp.Left = i - lTemp.Width
         lPattern.Left = i - lPattern.Width
         lStart.Left = i - lStart.Width
         lCase.Left = i - lCase.Width
-        Me.cbTemplates.Left = i + 9
+        Me.cbTemplates.Left = i + BaseSpacing
         Me.tbPattern.Left = Me.cbTemplates.Left
         Me.nudStart.Left = Me.cbTemplates.Left
         Me.cbCase.Left = Me.cbTemplates.Left
 
         ' Each input is stretched to end 9 px before the button or list to its right.
-        cbTemplates.Width = bAdd.Left - 9 - cbTemplates.Left
-        tbPattern.Width = tlvPreview.Left - 9 - tbPattern.Left
-        nudStart.Width = tlvPreview.Left - 9 - nudStart.Left
+        cbTemplates.Width = bAdd.Left - BaseSpacing - cbTemplates.Left
+        tbPattern.Width = tlvPreview.Left - BaseSpacing - tbPattern.Left
+        nudStart.Width = tlvPreview.Left - BaseSpacing - nudStart.Left
         cbCase.Width = nudStart.Width
     End Sub
 End Class

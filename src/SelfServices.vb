@@ -108,7 +108,7 @@ Module SelfServices
             If Remote_Source.Length > 2 AndAlso Remote_Source.Length < 10 Then
                 ' Any reply other than "1.0" is treated as a new version; there is no ordering
                 ' comparison.
-                If Remote_Source <> "1.0" Then
+                If Remote_Source <> MAIN_VER Then
                     If bground Then
                         Main.lNews.Text = GetLangText("new_ver") & "v" & Remote_Source
                         Main.lNews.Visible = True
