@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>J2, J3: browsing the tree and the source list, and going up and into folders.</summary>
+''' <summary>Browsing the tree and the source list, and going up and into folders.</summary>
 Public Class BrowseTests
     Private ReadOnly main As Main = StartTests.ShownMain()
     Private ReadOnly dir As String = Dialogs.NewFolder()

@@ -1,6 +1,6 @@
 Imports System.Xml
 
-''' <summary>J13: the language menu and the language files.</summary>
+''' <summary>The language menu and the language files.</summary>
 Public Class LanguageTests
     Private Shared Sub Choose(name As String)
         StartTests.Handle(My.Forms.Main, "cmsLangs_ItemClicked", My.Forms.Main.cmsLangs, New ToolStripItemClickedEventArgs(LangItem(name)))

@@ -1,4 +1,4 @@
-''' <summary>J14, J16: links, the help menu and the About box open their pages through the shell.</summary>
+''' <summary>Links, the help menu and the About box open their pages through the shell.</summary>
 Public Class LinkTests
     Private Shared Function Sorted(ParamArray pages() As String) As String()
         Return pages.OrderBy(Function(p) p).ToArray()

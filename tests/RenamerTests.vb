@@ -1,4 +1,4 @@
-''' <summary>J10–J12: the renamer's preview, templates and renaming on disk.</summary>
+''' <summary>The renamer's preview, templates and renaming on disk.</summary>
 Public Class RenamerTests
     Private ReadOnly dir As String = Dialogs.NewFolder()
     Private ReadOnly renamer As Renamer

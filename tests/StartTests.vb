@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J1: the start-up sets the language and the first run's templates.</summary>
+''' <summary>The start-up sets the language and the first run's templates.</summary>
 Public Class StartTests
     ''' <summary>Runs the program's own start-up handler, as My.Application does before the main form.</summary>
     Friend Shared Sub StartUp()

@@ -1,4 +1,4 @@
-''' <summary>J4–J9: choosing targets, copying paths, running, the target list, sorting and the renamer.</summary>
+''' <summary>Choosing targets, copying paths, running, the target list, sorting and the renamer.</summary>
 Public Class TargetTests
     Private ReadOnly main As Main = StartTests.ShownMain()
     Private ReadOnly dir As String = Dialogs.NewFolder()

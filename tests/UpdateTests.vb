@@ -1,7 +1,7 @@
 Imports System.Net
 Imports System.Threading.Tasks
 
-''' <summary>J15: the silent update check against a loopback server.</summary>
+''' <summary>The silent update check against a loopback server.</summary>
 Public Class UpdateTests
     Private Shared Function FreePort() As Integer
         Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
